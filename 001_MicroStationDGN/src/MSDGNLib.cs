@@ -1,0 +1,3 @@
+namespace MicroStationDGN{
+	#pragma warning disable 1591
+}
