@@ -25,5 +25,27 @@ namespace MicroStationDGN
 		//	Method Rewrite 
 		[MethodImpl(MethodImplOptions.InternalCall), DispId(1610743815)]
 		void Rewrite();
+
+		//	Property Count 
+		[DispId(1610743816)]
+		int Count
+		{
+			[MethodImpl(MethodImplOptions.InternalCall), DispId(1610743816)]
+			get;
+		}
+
+		//	Property Item: the default member, by name or by 0-based index
+		[DispId(0)]
+		Level this[[In, MarshalAs(UnmanagedType.Struct)] object Index]
+		{
+			[MethodImpl(MethodImplOptions.InternalCall), DispId(0)]
+			[return: MarshalAs(UnmanagedType.Interface)] get;
+		}
+
+		//	Method Find 
+		[MethodImpl(MethodImplOptions.InternalCall), DispId(1610743817)]
+		[return: MarshalAs(UnmanagedType.Interface)]
+		Level Find([In, MarshalAs(UnmanagedType.BStr)] string Name,
+			[In, Optional, MarshalAs(UnmanagedType.Interface)] Level PreviouslyFoundLevel);
 	}
 }

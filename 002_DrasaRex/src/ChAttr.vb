@@ -21,7 +21,7 @@ Public Class ChAttr
         Dim Name As String
     End Structure
 
-    Private LevelInfo() As LevelInfoSTR
+    Private LevelInfo() As LevelInfoSTR = New LevelInfoSTR() {}
 
     Private Sub ChAttr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The empty first item lets a row be mapped to nothing.
