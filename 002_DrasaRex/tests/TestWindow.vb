@@ -85,6 +85,7 @@ Public Class ModalCloser
 
     Private ReadOnly Timer As New Timer With {.Interval = 50}
     Public ReadOnly Titles As New List(Of String)
+    Public ReadOnly Contents As New List(Of String)
     Public ReadOnly ErrorRows As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
 
@@ -96,6 +97,7 @@ Public Class ModalCloser
     Private Sub CloseModal(ByVal sender As Object, ByVal e As EventArgs)
         For Each form As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
             Titles.Add(form.Text)
+            Contents.Add(String.Join("|", form.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
             Dim result As ErrorResult = TryCast(form, ErrorResult)
             If result IsNot Nothing Then
                 For Each row As DataGridViewRow In result.dgError.Rows
