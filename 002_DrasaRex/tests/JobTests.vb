@@ -89,6 +89,11 @@ Public Class JobTests
         Assert.Equal({first, second}, Column(Window.dgChangeFile, "dgiFilePath"))
         Assert.Equal({"A", "B", "既定"}, Column(Window.dgChange, "dgiBefore"))
         Assert.Equal({"True", "False", "False"}, Column(Window.dgChange, "dgiInUse"))
+
+        ' With no base drawing loaded yet, the empty 後レイヤ maps a row to nothing.
+        Window.dgChange.Rows(0).Selected = True
+        Window.cboAfter.SelectedIndex = 0
+        Assert.Equal("", ChangeRow("A").Cells("dgiAfter").Value)
     End Sub
 
     <Fact>
