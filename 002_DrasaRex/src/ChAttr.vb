@@ -334,8 +334,8 @@ Public Class ChAttr
                         Row.Cells("dgiAfterLineStyle").Value = ""
                         Row.Cells("dgiAfterWeight").Value = ""
                     Case dgiDelete.Index
-                        ' "0", 既定 and defpoints (any case) can never be marked for deletion. Mono raises
-                        ' CellValueChanged again for the same value, so an unticked row is left alone.
+                        ' "0", 既定 and defpoints (any case) can never be marked for deletion.
+                        ' Mono raises CellValueChanged again for the same value: an unticked row is left alone.
                         If Not CBool(Row.Cells("dgiDelete").Value) Then Exit Select
                         If Row.Cells("dgiBefore").Value.ToString() = LY0_KEY Or Row.Cells("dgiBefore").Value.ToString() = LY_KITEI Then
                             Row.Cells("dgiDelete").Value = False

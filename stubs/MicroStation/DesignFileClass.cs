@@ -23,7 +23,7 @@ namespace MicroStationDGN
 			this.application = application;
 			this.fileName = fileName;
 			LevelList = new LevelsClass(this);
-			Model = new ModelReferenceClass(this);
+			Model = new ModelReferenceClass();
 			foreach (string line in File.ReadAllLines(fileName, Encoding.UTF8))
 			{
 				if (line.Trim().Length == 0)
@@ -108,13 +108,7 @@ namespace MicroStationDGN
 	// The one model of a design file: its elements in file order.
 	public class ModelReferenceClass : ModelReference
 	{
-		private readonly DesignFileClass designFile;
 		internal readonly List<ElementClass> Elements = new List<ElementClass>();
-
-		internal ModelReferenceClass(DesignFileClass designFile)
-		{
-			this.designFile = designFile;
-		}
 
 		// The elements are taken at the call, so RemoveElement may run while they are walked.
 		public ElementEnumerator Scan(ElementScanCriteria Criteria)
