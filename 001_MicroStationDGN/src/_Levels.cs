@@ -34,7 +34,7 @@ namespace MicroStationDGN
 			get;
 		}
 
-		//	Property Item: the default member, by name or by 0-based index
+		//	Property Item: the default member, by name or by 1-based index
 		[DispId(0)]
 		Level this[[In, MarshalAs(UnmanagedType.Struct)] object Index]
 		{

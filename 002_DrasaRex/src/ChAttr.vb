@@ -73,15 +73,18 @@ Public Class ChAttr
         ssMain.Refresh()
 
         ' The stored setting is a full path, so Path.Combine returns it unchanged and the previous
-        ' copy is deleted before the new one is made.
-        If My.Settings.DefaultBaseFile.Length > 0 And File.Exists(My.Settings.DefaultBaseFile) Then
+        ' copy is deleted before the new one is made, unless that copy is the file dropped.
+        If My.Settings.DefaultBaseFile.Length > 0 And File.Exists(My.Settings.DefaultBaseFile) And My.Settings.DefaultBaseFile <> fileName Then
             File.Delete(Path.Combine(My.Application.Info.DirectoryPath, My.Settings.DefaultBaseFile))
         End If
         DefaultFileName = Path.Combine(My.Application.Info.DirectoryPath, Path.GetFileName(fileName))
         My.Settings.DefaultBaseFile = DefaultFileName
         ' The base file is copied next to the program so it can be reloaded on start even if the
-        ' original moves; its levels are still read from the original here.
-        FileCopy(fileName, DefaultFileName)
+        ' original moves; its levels are still read from the original here. A file that already
+        ' stands there is not copied onto itself.
+        If fileName <> DefaultFileName Then
+            FileCopy(fileName, DefaultFileName)
+        End If
 
         Call Me.GetBaseLevelInfo(fileName)
         Call Me.CheckExecute()
@@ -96,12 +99,14 @@ Public Class ChAttr
         End If
         ssiMessage.Text = "読み込み中です..."
         ssMain.Refresh()
-        If My.Settings.DefaultBaseFile.Length > 0 And File.Exists(My.Settings.DefaultBaseFile) Then
+        If My.Settings.DefaultBaseFile.Length > 0 And File.Exists(My.Settings.DefaultBaseFile) And My.Settings.DefaultBaseFile <> OFDDGN.FileName Then
             File.Delete(Path.Combine(My.Application.Info.DirectoryPath, My.Settings.DefaultBaseFile))
         End If
         DefaultFileName = Path.Combine(My.Application.Info.DirectoryPath, Path.GetFileName(OFDDGN.FileName))
         My.Settings.DefaultBaseFile = DefaultFileName
-        FileCopy(OFDDGN.FileName, DefaultFileName)
+        If OFDDGN.FileName <> DefaultFileName Then
+            FileCopy(OFDDGN.FileName, DefaultFileName)
+        End If
 
         Call Me.GetBaseLevelInfo(OFDDGN.FileName)
         Call Me.CheckExecute()
@@ -304,7 +309,8 @@ Public Class ChAttr
 
         ' 選択行をすべてチェックをつける
         For Each Row As DataGridViewRow In dgChange.SelectedRows
-            For i = 0 To LevelInfo.GetUpperBound(0)
+            ' The 削除 check needs no base level, so it runs once even before a base drawing is loaded.
+            For i = 0 To If(e.ColumnIndex = dgiDelete.Index, 0, LevelInfo.GetUpperBound(0))
                 Select Case e.ColumnIndex
                     Case dgiAfter.Index
                         ' Attributes are copied from the base level with the same name. A
@@ -443,7 +449,7 @@ Public Class ChAttr
                     ' index. Levels in use, in use in the active model, "0", 既定 and defpoints (any
                     ' case) are kept.
                     numLoop = 1
-                    Do While numLoop < datDgn.Levels.Count
+                    Do While numLoop <= datDgn.Levels.Count
                         myLevel = datDgn.Levels.Item(numLoop)
                         If Not myLevel.IsInUse Then
                             If myLevel.IsInUseWithinModel(MSApp.ActiveModelReference) Then
@@ -553,13 +559,14 @@ continue_do:
                     myLevel = datDgn.Levels.Find(rowChange.Cells("dgiBefore").Value.ToString)
                     If myLevel IsNot Nothing Then
                         errFileArray.Add(rowChangeFile.Cells("dgiFilePath").Value.ToString)
+                        errLevelArray.Add(rowChange.Cells("dgiBefore").Value.ToString)
                     End If
                 Next
                 datDgn.Save()
 
                 'レイヤ色変更
                 For Each rowChange In dgChange.Rows
-                    If rowChange.Cells("dgiAfter").Value Is Nothing Then
+                    If rowChange.Cells("dgiAfter").Value Is Nothing OrElse rowChange.Cells("dgiAfter").Value.ToString.Length = 0 Then
                         Continue For
                     End If
 
@@ -603,7 +610,7 @@ continue_do:
                 Next
                 'レイヤ名変更
                 For Each rowChange In dgChange.Rows
-                    If rowChange.Cells("dgiAfter").Value Is Nothing Then
+                    If rowChange.Cells("dgiAfter").Value Is Nothing OrElse rowChange.Cells("dgiAfter").Value.ToString.Length = 0 Then
                         Continue For
                     End If
 
@@ -643,7 +650,7 @@ continue_do:
                 datDgn.Save()
 
                 ' Levels that were still in use after their elements were moved are retried here:
-                ' the file is reopened from the copy saved at 586, and any level that stays in use
+                ' the file is reopened from the copy saved above, and any level that stays in use
                 ' after DeleteLevel is reported as a failure.
                 If InUseLevel.Count > 0 Then
                     MSApp.ActiveDesignFile.Close()
@@ -651,6 +658,7 @@ continue_do:
                     For numLoop = 0 To InUseLevel.Count - 1
                         myLevel = MSApp.ActiveDesignFile.Levels.Item(InUseLevel(numLoop))
                         MSApp.ActiveDesignFile.DeleteLevel(myLevel)
+                        MSApp.ActiveDesignFile.Levels.Rewrite()
                         If myLevel.IsInUse Then
                             errFileArray.Add(rowChangeFile.Cells("dgiFilePath").Value.ToString)
                             errLevelArray.Add(myLevel.Name)

@@ -46,11 +46,10 @@ Public Class ErrorResult
         'MicroStation関係の定義
         Dim MSApp As MicroStationDGN.Application
 
-        'MicroStationインスタンス生成
-        MSApp = New MicroStationDGN.Application
-
         ' Only the button column opens a file, using the hidden path of the clicked row.
         If e.ColumnIndex = Me.dgiOpenDgn.Index Then
+            'MicroStationインスタンス生成
+            MSApp = New MicroStationDGN.Application
             MSApp.Visible = True
             MSApp.OpenDesignFile(dgError.Item("dgiFilePath", e.RowIndex).Value.ToString)
         End If

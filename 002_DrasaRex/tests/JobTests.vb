@@ -56,6 +56,8 @@ Public Class JobTests
         Dim copy As String = Global.DrasaRex.My.MySettings.Default.DefaultBaseFile
         Assert.Equal(Path.GetFileName(base), Path.GetFileName(copy))
         Assert.Equal(File.ReadAllText(base), File.ReadAllText(copy))
+        Drop("dgBase_DragDrop", copy)
+        Assert.Equal(File.ReadAllText(base), File.ReadAllText(copy))
         File.Delete(copy)
 
         Assert.Equal({"Center", "Outline", "既定"}, Column(Window.dgBase, "dgiLevel"))
@@ -90,10 +92,14 @@ Public Class JobTests
         Assert.Equal({"A", "B", "既定"}, Column(Window.dgChange, "dgiBefore"))
         Assert.Equal({"True", "False", "False"}, Column(Window.dgChange, "dgiInUse"))
 
-        ' With no base drawing loaded yet, the empty 後レイヤ maps a row to nothing.
+        ' With no base drawing loaded yet, the empty 後レイヤ maps a row to nothing and 既定 takes no 削除.
         Window.dgChange.Rows(0).Selected = True
         Window.cboAfter.SelectedIndex = 0
         Assert.Equal("", ChangeRow("A").Cells("dgiAfter").Value)
+        Window.dgChange.ClearSelection()
+        ChangeRow("既定").Selected = True
+        ChangeRow("既定").Cells("dgiDelete").Value = True
+        Assert.False(CBool(ChangeRow("既定").Cells("dgiDelete").Value))
     End Sub
 
     <Fact>
@@ -181,9 +187,10 @@ Public Class JobTests
 
     <Fact>
     Public Sub ExecuteMapsDeletesAndMarksTheFile()
-        Dim change As String = Drawing("change.dgn", ChangeRecords)
+        Dim change As String = Drawing("change.dgn", ChangeRecords.Concat({"level|KEEP|2|0|0"}).ToArray())
         OpenWithBase()
         Drop("dgChangeFile_DragDrop", change)
+        MapLevel("KEEP", "")
         MapLevel("OUTLINE", "Outline")
         ChangeRow("OUTLINE").Cells("dgiByLevelColor").Value = True
         ChangeRow("OLD").Cells("dgiDelete").Value = True
@@ -194,7 +201,7 @@ Public Class JobTests
         End Using
 
         Assert.Equal("○", Window.dgChangeFile.Rows(0).Cells("dgiResult").Value)
-        Assert.Equal({"level|既定|0|0|0", "level|defpoints|7|0|0", "level|Outline|1|0|2",
+        Assert.Equal({"level|既定|0|0|0", "level|defpoints|7|0|0", "level|KEEP|2|0|0", "level|Outline|1|0|2",
                       "element|Outline|-1|0|0", "element|Outline|-1|1|3"}, Records(change))
     End Sub
 

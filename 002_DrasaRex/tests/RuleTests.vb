@@ -100,7 +100,7 @@ Public Class RuleTests
                 Window.btnExecute.PerformClick()
             End Using
             Assert.Equal(Not deleteUnused, Records(fileName).Contains("level|UNUSED|0|0|0"))
-            Assert.Equal(6 + If(deleteUnused, 0, 1), Records(fileName).Length)
+            Assert.Equal(5 + If(deleteUnused, 0, 2), Records(fileName).Length)
             Window.Close()
         Next
     End Sub

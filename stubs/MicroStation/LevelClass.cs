@@ -46,14 +46,14 @@ namespace MicroStationDGN
 			get { return levels.Count; }
 		}
 
-		// A name, or a 0-based index; a name that is not there throws.
+		// A name, or a 1-based index; a name that is not there throws.
 		public Level this[object Index]
 		{
 			get
 			{
 				if (!(Index is string))
 				{
-					return levels[Convert.ToInt32(Index)];
+					return levels[Convert.ToInt32(Index) - 1];
 				}
 				Level level = Find((string)Index, null);
 				if (level == null)
