@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Coclass interface Application: the running application, its open design file and model
-	[TypeLibType((short)4288), Guid("1A001DC4-15C7-4E9B-A298-0A4C2C6A7F84")]
+	[TypeLibType(4288), Guid("1A001DC4-15C7-4E9B-A298-0A4C2C6A7F84")]
 	[ComImport, CoClass(typeof(ApplicationClass))]
 	public interface Application
 	{

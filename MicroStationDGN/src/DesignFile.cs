@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Interface DesignFile: an open drawing with its levels and line styles
-	[TypeLibType((short)4288), Guid("4B924184-C7EC-4038-A70F-2028D88AF2C0")]
+	[TypeLibType(4288), Guid("4B924184-C7EC-4038-A70F-2028D88AF2C0")]
 	[ComImport]
 	public interface DesignFile
 	{

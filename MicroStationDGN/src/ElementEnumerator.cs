@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Interface ElementEnumerator: walks the elements a scan or a fence gives
-	[TypeLibType((short)4288), Guid("5B25D6EE-8E46-41EB-A1AB-651843A9888D")]
+	[TypeLibType(4288), Guid("5B25D6EE-8E46-41EB-A1AB-651843A9888D")]
 	[ComImport]
 	public interface ElementEnumerator
 	{

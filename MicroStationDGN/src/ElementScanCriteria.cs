@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Coclass interface ElementScanCriteria: which elements ModelReference.Scan gives
-	[TypeLibType((short)4288), Guid("CE4513D6-91B0-4384-8D1E-E4C843F3CAC3")]
+	[TypeLibType(4288), Guid("CE4513D6-91B0-4384-8D1E-E4C843F3CAC3")]
 	[ComImport, CoClass(typeof(ElementScanCriteriaClass))]
 	public interface ElementScanCriteria
 	{

@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Interface IModalDialogEvents: told of each modal dialog the application opens and closes
-	[TypeLibType((short)4288), Guid("4D8BD816-0903-43E5-BA9D-43EA3604AE04")]
+	[TypeLibType(4288), Guid("4D8BD816-0903-43E5-BA9D-43EA3604AE04")]
 	[ComImport]
 	public interface IModalDialogEvents
 	{

@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Interface LineStyle: a line style of a design file
-	[TypeLibType((short)4288), Guid("305EA8BF-5427-46E0-B205-88E1400A2F1E")]
+	[TypeLibType(4288), Guid("305EA8BF-5427-46E0-B205-88E1400A2F1E")]
 	[ComImport]
 	public interface LineStyle
 	{

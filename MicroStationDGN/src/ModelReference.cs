@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Interface ModelReference: a model of a design file and its elements
-	[TypeLibType((short)4288), Guid("C4796C21-D47F-4783-8D91-03FCE8700BA7")]
+	[TypeLibType(4288), Guid("C4796C21-D47F-4783-8D91-03FCE8700BA7")]
 	[ComImport]
 	public interface ModelReference
 	{

@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Interface _Element: the attributes of one element of a model
-	[TypeLibType((short)4288), Guid("6F5561F8-7A1C-4EEA-969D-962D4AA26B5A")]
+	[TypeLibType(4288), Guid("6F5561F8-7A1C-4EEA-969D-962D4AA26B5A")]
 	[ComImport]
 	public interface _Element
 	{

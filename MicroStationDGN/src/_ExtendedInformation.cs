@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Generated from IDL definition of interface _ExtendedInformation
-	[TypeLibType((short)4288), Guid("D7D80FC6-7AA4-464A-BC78-0DD76372AFD4")]
+	[TypeLibType(4288), Guid("D7D80FC6-7AA4-464A-BC78-0DD76372AFD4")]
 	[ComImport]
     public interface _ExtendedInformation
 	{

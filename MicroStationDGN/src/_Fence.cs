@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Generated from IDL definition of interface _Fence
-	[TypeLibType((short)4288), Guid("7A54FA94-6264-4310-91A5-4900B3553B4B")]
+	[TypeLibType(4288), Guid("7A54FA94-6264-4310-91A5-4900B3553B4B")]
 	[ComImport]
     public interface _Fence
 	{

@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Generated from IDL definition of interface _Font
-	[TypeLibType((short)4288), Guid("AA62D673-391F-4959-B26B-BBA1434970B4")]
+	[TypeLibType(4288), Guid("AA62D673-391F-4959-B26B-BBA1434970B4")]
 	[ComImport]
     public interface _Font
 	{

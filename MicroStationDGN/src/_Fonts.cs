@@ -6,7 +6,7 @@ using System.Collections;
 namespace MicroStationDGN
 {
 	// Generated from IDL definition of interface _Fonts
-	[TypeLibType((short)4288), Guid("57578970-B32A-43AE-8AD9-BB48EBF08951")]
+	[TypeLibType(4288), Guid("57578970-B32A-43AE-8AD9-BB48EBF08951")]
 	[ComImport]
     public interface _Fonts: IEnumerable
 	{

@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Generated from IDL definition of interface _GeoReferenceInformation
-	[TypeLibType((short)4288), Guid("BA8E3BA9-D80E-4EE1-9163-9EDF3D3ED11C")]
+	[TypeLibType(4288), Guid("BA8E3BA9-D80E-4EE1-9163-9EDF3D3ED11C")]
 	[ComImport]
     public interface _GeoReferenceInformation
 	{

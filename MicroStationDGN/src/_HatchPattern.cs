@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Generated from IDL definition of interface _HatchPattern
-	[TypeLibType((short)4160), Guid("05515BE1-76C3-11D5-827F-0050DA59EDB6")]
+	[TypeLibType(4160), Guid("05515BE1-76C3-11D5-827F-0050DA59EDB6")]
 	[ComImport]
     public interface _HatchPattern
 	{

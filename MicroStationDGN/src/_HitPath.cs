@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Generated from IDL definition of interface _HitPath
-	[TypeLibType((short)4304), Guid("0F3749D0-4A7C-418D-84C5-96D23815CB1E")]
+	[TypeLibType(4304), Guid("0F3749D0-4A7C-418D-84C5-96D23815CB1E")]
 	[ComImport]
     public interface _HitPath
 	{

@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Generated from IDL definition of interface _InterpolationCurve
-	[TypeLibType((short)4288), Guid("D47C8B4B-075B-4701-BD43-FAA6E780EB41")]
+	[TypeLibType(4288), Guid("D47C8B4B-075B-4701-BD43-FAA6E780EB41")]
 	[ComImport]
     public interface _InterpolationCurve
 	{

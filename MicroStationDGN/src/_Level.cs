@@ -5,7 +5,7 @@ using System.Runtime.InteropServices;
 namespace MicroStationDGN
 {
 	// Generated from IDL definition of interface _Level
-	[TypeLibType((short)4288), Guid("51186D24-E7EE-11D4-A8DE-00508B4D8FED")]
+	[TypeLibType(4288), Guid("51186D24-E7EE-11D4-A8DE-00508B4D8FED")]
 	[ComImport]
     public interface _Level
 	{

@@ -6,7 +6,7 @@ using System.Collections;
 namespace MicroStationDGN
 {
 	// Generated from IDL definition of interface _Levels
-	[TypeLibType((short)4288), Guid("A110FAE4-1C68-11D5-A919-00508B4D8FED")]
+	[TypeLibType(4288), Guid("A110FAE4-1C68-11D5-A919-00508B4D8FED")]
 	[ComImport]
     public interface _Levels: IEnumerable
 	{

@@ -11,7 +11,7 @@ namespace MicroStationDGN
     /// </summary>
     [ComImport]
     [Guid("480AE1AA-4219-4A4A-BA3B-695B7F35FCAD")]
-    [TypeLibType((short)4288)]
+    [TypeLibType(4288)]
     public interface _Raster
     {
         /// <summary>

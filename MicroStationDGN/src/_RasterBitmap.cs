@@ -9,7 +9,7 @@ namespace MicroStationDGN
     /// </summary>
     [ComImport]
     [Guid("014A89CC-EC97-45AB-B02C-FDE41D1B2E19")]
-    [TypeLibType((short)4288)]
+    [TypeLibType(4288)]
     public interface _RasterBitmap
     {
         [DispId(1610743808)]

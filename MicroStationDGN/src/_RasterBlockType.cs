@@ -10,7 +10,7 @@ namespace MicroStationDGN
     /// </summary>
     [ComImport]
     [Guid("769D0345-1F8D-4669-9C19-B6E3A8DFD58D")]
-    [TypeLibType((short)4288)]
+    [TypeLibType(4288)]
     public interface _RasterBlockType
     {
         [DispId(1610743808)]

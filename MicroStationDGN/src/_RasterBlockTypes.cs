@@ -11,7 +11,7 @@ namespace MicroStationDGN
     /// </summary>
     [ComImport]
     [Guid("50EF83AA-032F-41EF-86DF-41535B385DC8")]
-    [TypeLibType((short)4288)]
+    [TypeLibType(4288)]
     public interface _RasterBlockTypes : IEnumerable
     {
         /// <summary>
@@ -19,7 +19,7 @@ namespace MicroStationDGN
         /// on this collection.
         /// </summary>
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [TypeLibFunc((short)1088)]
+        [TypeLibFunc(1088)]
         [DispId(-4)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         new IEnumerator GetEnumerator();

@@ -8,7 +8,7 @@ namespace MicroStationDGN
     /// Editable vertex list of a raster's clip boundary.
     /// </summary>
     [ComImport]
-    [TypeLibType((short)4288)]
+    [TypeLibType(4288)]
     [Guid("A08DEF4A-0D34-400F-9B80-11C2B0A16F72")]
     public interface _RasterClipBoundary
     {

@@ -10,7 +10,7 @@ namespace MicroStationDGN
     /// </summary>
     [ComImport]
     [Guid("8C4BA9EC-D022-42F4-A00F-9B8A2452375F")]
-    [TypeLibType((short)4288)]
+    [TypeLibType(4288)]
     public interface _RasterClipMask
     {
 

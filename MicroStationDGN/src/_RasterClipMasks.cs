@@ -11,7 +11,7 @@ namespace MicroStationDGN
     /// </summary>
     [ComImport]
     [Guid("304F3BEC-7E24-48FC-BFF2-64EBD4234387")]
-    [TypeLibType((short)4288)]
+    [TypeLibType(4288)]
     public interface _RasterClipMasks : IEnumerable
     {
         /// <summary>
@@ -20,7 +20,7 @@ namespace MicroStationDGN
         /// </summary>
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [TypeLibFunc((short)1088)]
+        [TypeLibFunc(1088)]
         [DispId(-4)]
         new IEnumerator GetEnumerator();
 

@@ -9,7 +9,7 @@ namespace MicroStationDGN
     /// </summary>
     [ComImport]
     [Guid("874DE3FF-C3DC-436E-ABF8-FAE12CD0EFA5")]
-    [TypeLibType((short)4288)]
+    [TypeLibType(4288)]
     public interface _RasterColorMode
     {
         [DispId(1610743808)]

@@ -10,13 +10,13 @@ namespace MicroStationDGN
     /// </summary>
     [ComImport]
     [Guid("A61A6393-AA07-414A-8480-B7AD7EB83F14")]
-    [TypeLibType((short)4288)]
+    [TypeLibType(4288)]
     public interface _RasterColorModes : IEnumerable
     {
         /// <summary>
         /// The marshaler adapts the COM enumerator to IEnumerator so foreach works on this list.
         /// </summary>
-        [TypeLibFunc((short)1088)]
+        [TypeLibFunc(1088)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         [DispId(-4)]
         [MethodImpl(MethodImplOptions.InternalCall)]

@@ -9,7 +9,7 @@ namespace MicroStationDGN
     /// </summary>
     [ComImport]
     [Guid("DFC2D2A5-13BB-4EE0-BB45-E14E75A944BA")]
-    [TypeLibType((short)4288)]
+    [TypeLibType(4288)]
     public interface _RasterCompressionMode
     {
 

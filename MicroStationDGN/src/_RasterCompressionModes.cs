@@ -10,7 +10,7 @@ namespace MicroStationDGN
     /// </summary>
     [ComImport]
     [Guid("DE6AF13B-B09C-451A-AC06-58DBB658127F")]
-    [TypeLibType((short)4288)]
+    [TypeLibType(4288)]
     public interface _RasterCompressionModes : IEnumerable
     {
         /// <summary>
@@ -19,7 +19,7 @@ namespace MicroStationDGN
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(-4)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [TypeLibFunc((short)1088)]
+        [TypeLibFunc(1088)]
         new IEnumerator GetEnumerator();
         
         [DispId(1610743810)]

@@ -10,19 +10,19 @@ namespace MicroStationDGN
     /// </summary>
     [ComImport]
     [Guid("DDE08DED-E2ED-4937-A889-5698903179BA")]
-    [TypeLibType((short)4288)]
+    [TypeLibType(4288)]
     public interface _RasterEnumerator
     {
         /// <summary>
         /// Returns the number fetched in a single out VARIANT, so a result below cElements marks
         /// the end.
         /// </summary>
-        [TypeLibFunc((short)0x40)]
+        [TypeLibFunc(0x40)]
         [DispId(1610743809)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         uint Next([In] uint cElements, [Out, MarshalAs(UnmanagedType.Struct)] out object pvar);
         
-        [TypeLibFunc((short)0x40)]
+        [TypeLibFunc(0x40)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(1610743810)]
         void Skip([In] uint cElements);

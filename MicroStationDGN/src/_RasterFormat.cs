@@ -9,7 +9,7 @@ namespace MicroStationDGN
     /// </summary>
     [ComImport]
     [Guid("2960DA3B-E295-4708-8EF8-AA19CF0ADEBA")]
-    [TypeLibType((short)4288)]
+    [TypeLibType(4288)]
     public interface _RasterFormat
     {
         [DispId(1610743808)]

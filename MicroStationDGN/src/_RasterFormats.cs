@@ -10,11 +10,11 @@ namespace MicroStationDGN
     /// </summary>
     [ComImport]
     [Guid("0D838A6C-578D-44D5-A0C6-5CF7116D7282")]
-    [TypeLibType((short)4288)]
+    [TypeLibType(4288)]
     public interface _RasterFormats : IEnumerable
     {
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [TypeLibFunc((short)1088)]
+        [TypeLibFunc(1088)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(-4)]
         new IEnumerator GetEnumerator();
