@@ -270,7 +270,6 @@ Public Class ChAttr
         Dim bolAddLayer As Boolean = True
 
         Dim i As Integer = 0
-        Dim ii As Integer = 0
 
         myLevels = MSApp.ActiveDesignFile.Levels
 
@@ -708,8 +707,6 @@ end_sub:
     ''' </summary>
     Private Sub ReLoadChangeFile()
         Dim row As DataGridViewRow
-
-        Dim i As Integer = 0
 
         MSApp.Visible = False
         dgChange.RowCount = 0

@@ -198,9 +198,7 @@ Public Class FUEditLevel
     ''' <returns>検索したレベル</returns>
     ''' <remarks></remarks>
     Private Function FindLevel(ByVal levelName As String) As MicroStationDGN.Level
-        Dim tmpLevel As MicroStationDGN.Level = MSApp.ActiveDesignFile.Levels.Find(levelName, Nothing)
-
-        Return tmpLevel
+        Return MSApp.ActiveDesignFile.Levels.Find(levelName, Nothing)
 
     End Function
 
